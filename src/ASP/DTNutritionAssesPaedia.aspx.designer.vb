@@ -8,6 +8,7 @@ Namespace ASP
     <System.Runtime.CompilerServices.CompilerGlobalScope()>
     Public Class dietary_dtnutritionassespaedia_aspx
         Inherits Global.Dietary_DTNutritionAssesPaedia
+        Implements System.Web.SessionState.IRequiresSessionState
 
         Private Shared initialized As Boolean
         Private Shared stringResource As Object
