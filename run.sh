@@ -2,7 +2,7 @@
 # ./run.sh install | test | start | stop  (see README.md)
 set -euo pipefail
 cd "$(dirname "$0")"
-export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+export DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1 PGOPTIONS='-c client_min_messages=warning'
 
 # Builds the site into $SITE (a folder that Apache's user www-data can read) and starts PostgreSQL with the schema.
 build_site() {

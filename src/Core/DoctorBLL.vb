@@ -6,9 +6,9 @@ Namespace Cylaza.Mediware.CAS.Core
             Dim cmd As New NpgsqlCommand("SELECT DO_CODE, DO_NAME, US_CODE, DEPT_CODE FROM DOCTOR " &
                 "WHERE (@US_CODE = '' OR US_CODE = @US_CODE) AND (@DO_CODE = '' OR DO_CODE = @DO_CODE) " &
                 "AND (@DEPT_CODE = '' OR DEPT_CODE = @DEPT_CODE) ORDER BY DO_NAME")
-            cmd.Parameters.AddWithValue("US_CODE", Convert.ToString(UserCode))
-            cmd.Parameters.AddWithValue("DO_CODE", Convert.ToString(DoCode))
-            cmd.Parameters.AddWithValue("DEPT_CODE", Convert.ToString(DeptCode))
+            cmd.Parameters.AddWithValue("US_CODE", If(UserCode, ""))
+            cmd.Parameters.AddWithValue("DO_CODE", If(DoCode, ""))
+            cmd.Parameters.AddWithValue("DEPT_CODE", If(DeptCode, ""))
             Return GetDataTable(cmd)
         End Function
     End Class
