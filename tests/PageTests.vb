@@ -4,11 +4,11 @@ Imports Xunit
 ' The jobs of the paediatric nutrition assessment page, run through the site as a browser does.
 Public Class PageTests
     Private ReadOnly Client As New PageClient()
-    Private ReadOnly Today As String = DateTime.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
+    Private Shared ReadOnly Today As String = DateTime.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)
 
     Private Shared Function Assessment(ByVal weight As String, ByVal height As String, ByVal diet As String) As Dictionary(Of String, String)
         Return New Dictionary(Of String, String) From {
-            {"txtdatetime2", DateTime.Now.ToString("dd/MM/yyyy", Globalization.CultureInfo.InvariantCulture)},
+            {"txtdatetime2", Today},
             {"txtAdmitWeight", weight}, {"txtWeightforHt", "15"}, {"ddl_WeightfoHtWasting", "2"},
             {"txtAdmitHt", height}, {"txtHtforAge", "95"}, {"ddl_HeightfoAgeStunting", "3"},
             {"chkChewing", "0"}, {"chkvomiting", "0"}, {"chkDiagOthers", "0"}, {"txtDiagOthers", "Rickets"},
