@@ -109,6 +109,7 @@
                                     <option value="0">Select</option>
                                     <option value="1">Normal(90% - 110%)</option>
                                     <option value="2">Mild Malnutrition(80% - 89%)</option>
+                                    <option value="3">Moderate Malnutrition(70% - 79%)</option>
                                     <option value="4">Severe Malnutrition(70% or oedema)</option>
                                 </select>
                                 <div class="Clear">

@@ -181,6 +181,7 @@ Partial Class Dietary_DTNutritionAssesPaedia
 
         Catch exp As Exception
             _genfun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & exp.Message & " Exception Path : " & System.Web.HttpContext.Current.Request.RawUrl, exp, "", "")
+            Call RunScript("ShowError('Error','Failed to save');")
         End Try
     End Sub
 

@@ -9,8 +9,8 @@ Public Class PageTests
     Private Shared Function Assessment(ByVal weight As String, ByVal height As String, ByVal diet As String) As Dictionary(Of String, String)
         Return New Dictionary(Of String, String) From {
             {"txtdatetime2", Today},
-            {"txtAdmitWeight", weight}, {"txtWeightforHt", "15"}, {"ddl_WeightfoHtWasting", "2"},
-            {"txtAdmitHt", height}, {"txtHtforAge", "95"}, {"ddl_HeightfoAgeStunting", "3"},
+            {"txtAdmitWeight", weight}, {"txtWeightforHt", "15"}, {"ddl_WeightfoHtWasting", "3"},
+            {"txtAdmitHt", height}, {"txtHtforAge", "95"}, {"ddl_HeightfoAgeStunting", "2"},
             {"chkChewing", "0"}, {"chkvomiting", "0"}, {"chkDiagOthers", "0"}, {"txtDiagOthers", "Rickets"},
             {"RBtb_SurgicalInvtn", "1"}, {"RBtn_DoorlingSaliva", "2"}, {"RBtn_Lactose", "0"},
             {"RBtn_foodpreferences", "2"}, {"txtFoodothers", "Eggs only"}, {"txtPrescribedFood", diet}}
@@ -25,8 +25,8 @@ Public Class PageTests
         Assert.Equal("80.00", PageClient.InputValue(page, "txtWeightforHtPer"))
         Assert.Equal("89.47", PageClient.InputValue(page, "txtHtforAgePer"))
         Assert.Equal("85", PageClient.InputValue(page, "txtAdmitHt"))
-        Assert.Contains("<option selected=""selected"" value=""2"">", page)
-        Assert.Contains("<option selected=""selected"" value=""3"">", page)
+        Assert.Contains("<option selected=""selected"" value=""3"">Moderate Malnutrition(70% - 79%)</option>", page)
+        Assert.Contains("<option selected=""selected"" value=""2"">Mild Malnutrition (90% - 94%)</option>", page)
         Assert.True(PageClient.IsChecked(page, "chkChewing"))
         Assert.True(PageClient.IsChecked(page, "chkvomiting"))
         Assert.False(PageClient.IsChecked(page, "chkOralIntake"))
@@ -67,6 +67,7 @@ Public Class PageTests
         Assert.True(IsDBNull(row("VSC_SLNO")))
         Assert.Equal("U1", CStr(row("US_CODE")))
         Assert.Equal("D001", CStr(row("DO_CODE")))
+        Assert.Equal("3", CStr(row("DNC_WEIGHTFORHEIGHTWASTING")))
         Assert.Equal(DateOnly.FromDateTime(DateTime.Today), CType(row("DND_DATETIME"), DateOnly))
     End Sub
 
@@ -120,13 +121,16 @@ Public Class PageTests
     End Sub
 
     <Fact>
-    Public Sub MandatoryFieldsStopTheSave()
+    Public Sub MandatoryFieldsAndAFailedSaveShowAnError()
         Dim ptNo As String = PageClient.NewCode("P")
         Dim query As String = "IpNo=" & PageClient.NewInPatient(ptNo) & "&pt_no=" & ptNo
         Dim page As String = Client.SignInAndOpen("U1", query)
         Assert.Contains("ShowError('Error','Height is mandatory')", Client.Save(query, page, Assessment("12", "", "Soft diet")))
         Assert.Contains("ShowError('Error','Weight is mandatory')", Client.Save(query, page, Assessment("", "85", "Soft diet")))
         Assert.Contains("ShowError('Error','Prescribed diet is mandatory')", Client.Save(query, page, Assessment("12", "85", "")))
+        Dim notANumber As Dictionary(Of String, String) = Assessment("12", "85", "Soft diet")
+        notANumber("txtHeadCirc") = "40 cm"
+        Assert.Contains("ShowError('Error','Failed to save')", Client.Save(query, page, notANumber))
         Assert.Equal(0, Rows(ptNo).Rows.Count)
     End Sub
 

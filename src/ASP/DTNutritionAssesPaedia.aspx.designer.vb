@@ -375,6 +375,14 @@ Namespace ASP
         End Function
 
         <DebuggerNonUserCode()>
+        Private Function BuildWastingItemModerate() As ListItem
+            Dim item As New ListItem()
+            item.Value = "3"
+            item.Text = "Moderate Malnutrition(70% - 79%)"
+            Return item
+        End Function
+
+        <DebuggerNonUserCode()>
         Private Function BuildWastingItemSevere() As ListItem
             Dim item As New ListItem()
             item.Value = "4"
@@ -390,13 +398,15 @@ Namespace ASP
             CType(ctrl, IAttributeAccessor).SetAttribute("class", "bedshift_popup_txt2")
             CType(ctrl, IAttributeAccessor).SetAttribute("style", "width: 41.2%; color:black;font-weight:initial; border: 1px solid #898A8B;")
             Dim selectItem As ListItem = Me.BuildWastingItemSelect()
-            Dim normalItem, mildItem, severeItem As ListItem
+            Dim normalItem, mildItem, moderateItem, severeItem As ListItem
             Dim parser As IParserAccessor = ctrl
             parser.AddParsedSubObject(selectItem)
             normalItem = Me.BuildWastingItemNormal()
             parser.AddParsedSubObject(normalItem)
             mildItem = Me.BuildWastingItemMild()
             parser.AddParsedSubObject(mildItem)
+            moderateItem = Me.BuildWastingItemModerate()
+            parser.AddParsedSubObject(moderateItem)
             severeItem = Me.BuildWastingItemSevere()
             parser.AddParsedSubObject(severeItem)
             Return ctrl
