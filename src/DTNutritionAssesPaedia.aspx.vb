@@ -224,9 +224,9 @@ Partial Class Dietary_DTNutritionAssesPaedia
             ddl_WeightfoHtWasting.SelectedIndex = dtNutritionTbl.Rows(0)("DNC_WEIGHTFORHEIGHTWASTING")
             If (txtAdmitWeight.Value > 0) AndAlso (txtWeightforHt.Value > 0) Then
 
-                Dim wihi As Decimal
-                wihi = (txtAdmitWeight.Value / txtWeightforHt.Value) * 100
-                txtWeightforHtPer.Value = wihi.ToString("00.00")
+                Dim weightForHtPer As Decimal
+                weightForHtPer = (txtAdmitWeight.Value / txtWeightforHt.Value) * 100
+                txtWeightforHtPer.Value = weightForHtPer.ToString("00.00")
             End If
 
 
@@ -236,9 +236,9 @@ Partial Class Dietary_DTNutritionAssesPaedia
 
             If (txtAdmitHt.Value > 0) AndAlso (txtHtforAge.Value > 0) Then
 
-                Dim wectval As Decimal
-                wectval = (Convert.ToDecimal(txtAdmitHt.Value) / Convert.ToDecimal(txtHtforAge.Value)) * 100
-                txtHtforAgePer.Value = wectval.ToString("00.00")
+                Dim htForAgePer As Decimal
+                htForAgePer = (Convert.ToDecimal(txtAdmitHt.Value) / Convert.ToDecimal(txtHtforAge.Value)) * 100
+                txtHtforAgePer.Value = htForAgePer.ToString("00.00")
             End If
 
             If (dtNutritionTbl.Rows(0)("DNC_CHEWORSWALLOWDIFF") = 1) Then
